@@ -112,18 +112,18 @@ Public Class MainFormTests
         Dim form As MainForm = NewForm()
         form.FileName.Text = WriteCsv("big.csv", 150000)
         form.MaxRows.Value = 50000
-        Dim boxes As List(Of String)
-        Using stopper As New Timer With {.Interval = 1}
-            AddHandler stopper.Tick,
-                Sub()
-                    If form.FileNumber.Text = "1" Then
-                        stopper.Stop()
-                        form.StopBtn.PerformClick()
-                    End If
-                End Sub
-            stopper.Start()
-            boxes = Click(AddressOf form.GoBtn.PerformClick)
-        End Using
+        ' Posted once the first file starts, so what is clicked below comes in through the run's
+        ' own message pumping, as a user's clicks would.
+        AddHandler form.FileNumber.TextChanged,
+            Sub()
+                If form.FileNumber.Text = "1" Then
+                    form.BeginInvoke(
+                        Sub()
+                            form.StopBtn.PerformClick()
+                        End Sub)
+                End If
+            End Sub
+        Dim boxes As List(Of String) = Click(AddressOf form.GoBtn.PerformClick)
         Assert.Equal({"Stopped! Files created: 1" & vbCrLf & "Total Lines: 50,001"}, boxes)
         Assert.Equal(50001, File.ReadAllLines(InSplitFolder("big1.CSV")).Length)
         Assert.False(File.Exists(InSplitFolder("big2.CSV")))
