@@ -128,7 +128,6 @@ Public Class MainForm
         isStop = True
         StopBtn.Visible = False
         Threading.Thread.Sleep(3000)
-        GoBtn.Visible = True
         Status = "Stopped!"
     End Sub
 

@@ -120,6 +120,8 @@ Public Class MainFormTests
                     form.BeginInvoke(
                         Sub()
                             form.StopBtn.PerformClick()
+                            ' Split File stays hidden until the stopped run ends, so no second run starts.
+                            form.GoBtn.PerformClick()
                         End Sub)
                 End If
             End Sub
