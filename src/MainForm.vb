@@ -186,6 +186,7 @@ Public Class MainForm
 
     Private Sub FileName_TextChanged(sender As Object, e As EventArgs) Handles FileName.TextChanged
         ' OutputPath is filled only when empty, so a folder the user picked is kept.
+        If FileName.Text = "" Then Exit Sub
         filepath = Path.GetDirectoryName(FileName.Text)
         If OutputPath.Text = "" Then
             OutputPath.Text = filepath & "\Split\"

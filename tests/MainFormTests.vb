@@ -141,6 +141,10 @@ Public Class MainFormTests
         form.OutputPath.Text = "elsewhere"
         form.FileName.Text = WriteCsv("b.csv", 1)
         Assert.Equal("elsewhere", form.OutputPath.Text)
+
+        ' Clearing the file name, as before typing a new one, keeps the output path.
+        form.FileName.Text = ""
+        Assert.Equal("elsewhere", form.OutputPath.Text)
     End Sub
 
     <Fact>
