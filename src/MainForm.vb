@@ -43,6 +43,7 @@ Public Class MainForm
             Try
                 My.Computer.FileSystem.CreateDirectory(filepath & "\Split\")
             Catch ex As Exception
+                sr.Close()
                 MsgBox(ex.Message)
                 HourGlass.Enabled = False
                 StopBtn.Visible = False
@@ -63,29 +64,31 @@ Public Class MainForm
                 ' Files are named from the input's base name plus the file number, so sales.csv
                 ' gives sales1.CSV, sales2.CSV in OutputPath; a file of the same name is
                 ' overwritten.
-                Dim wf As New StreamWriter(OutputPath.Text & "\" & fname & fcount & ".CSV")
-                If HasHeader.Checked = True Then
-                    wf.WriteLine(Header.Text)
-                End If
-                ' Each file gets at most Val(MaxRows.Text) data lines after its header. Example:
-                ' 250,000 data lines with MaxRows 100,000 give files 1 to 3 holding 100,000,
-                ' 100,000 and 50,000 rows.
-                For i As Double = 1 To Val(MaxRows.Text)
-                    Dim rdata As String = sr.ReadLine
-                    If rdata Is Nothing Then Exit For
-                    wf.WriteLine(rdata)
-                    lcount += 1
-                    ' Refreshing the count and pumping messages every 1,000 lines lets Stop clicks
-                    ' through without paying that cost on every line.
-                    If lcount Mod 1000 = 0 Then
-                        TotalLines.Text = Format(lcount, "N0")
-                        Application.DoEvents()
+                Using wf As New StreamWriter(OutputPath.Text & "\" & fname & fcount & ".CSV")
+                    If HasHeader.Checked = True Then
+                        wf.WriteLine(Header.Text)
                     End If
-                Next
-                wf.Close()
+                    ' Each file gets at most Val(MaxRows.Text) data lines after its header. Example:
+                    ' 250,000 data lines with MaxRows 100,000 give files 1 to 3 holding 100,000,
+                    ' 100,000 and 50,000 rows.
+                    For i As Double = 1 To Val(MaxRows.Text)
+                        Dim rdata As String = sr.ReadLine
+                        If rdata Is Nothing Then Exit For
+                        wf.WriteLine(rdata)
+                        lcount += 1
+                        ' Refreshing the count and pumping messages every 1,000 lines lets Stop clicks
+                        ' through without paying that cost on every line.
+                        If lcount Mod 1000 = 0 Then
+                            TotalLines.Text = Format(lcount, "N0")
+                            Application.DoEvents()
+                        End If
+                    Next
+                    wf.Close()
+                End Using
             End While
             sr.Close()
         Catch ex As Exception
+            sr.Close()
             MsgBox(ex.Message)
             HourGlass.Enabled = False
             StopBtn.Visible = False
