@@ -104,8 +104,9 @@ Public Class MainForm
     End Sub
 
     Private Sub FilesButton_Click(sender As Object, e As EventArgs) Handles FilesButton.Click
-        OpenFileDialog1.ShowDialog()
-        FileName.Text = OpenFileDialog1.FileName
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
+            FileName.Text = OpenFileDialog1.FileName
+        End If
     End Sub
 
     Private Sub ViewHeaderBtn_Click(sender As Object, e As EventArgs) Handles ViewHeaderBtn.Click
@@ -183,8 +184,9 @@ Public Class MainForm
     End Sub
 
     Private Sub OutputBtn_Click(sender As Object, e As EventArgs) Handles OutputBtn.Click
-        FolderBrowserDialog1.ShowDialog()
-        OutputPath.Text = FolderBrowserDialog1.SelectedPath
+        If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then
+            OutputPath.Text = FolderBrowserDialog1.SelectedPath
+        End If
     End Sub
 
     Private Sub FileName_TextChanged(sender As Object, e As EventArgs) Handles FileName.TextChanged
