@@ -31,7 +31,7 @@ Public Class HourGlass
                 Application.UseWaitCursor = Value
                 Dim LForm As Form = Form.ActiveForm
                 ' Nothing is sent while another application has focus.
-                If Not LForm Is Nothing AndAlso LForm.Name <> "" Then
+                If Not LForm Is Nothing Then
                     ' WM_SETCURSOR makes the active form show the new cursor at once rather than
                     ' on the next mouse move.
                     SendMessage(LForm.Handle, &H20, LForm.Handle, 1)
